@@ -50,15 +50,7 @@ Public Class ShutdownFormTests
 
             Tick(form, 1)
             Assert.Equal("01:29:59", form.LabelSeconds.Text)
-            form.CountDown.Enabled = False
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub Seconds_WrapAtTheEndOfAMinute()
-        Using form As ShutdownForm = OpenForm()
-            form.ButtonStartCountdown.PerformClick()
-            Tick(form, 60)
+            Tick(form, 59)
             Assert.Equal("01:29:00", form.LabelSeconds.Text)
             Tick(form, 1)
             Assert.Equal("01:28:59", form.LabelSeconds.Text)
