@@ -4,10 +4,10 @@ Public Class ShutdownForm
     ''' <summary>
     ''' Remaining countdown time in seconds; it is set on start and decremented once per tick.
     ''' </summary>
-    Dim i As Long
+    Dim SecondsLeft As Long
     ''' <summary>
-    ''' Seconds field kept as text. It counts down on its own, separately from i, and is reset to
-    ''' "60" on every start so the first tick shows 59.
+    ''' Seconds field kept as text. It counts down on its own, separately from SecondsLeft, and is
+    ''' reset to "60" on every start so the first tick shows 59.
     ''' </summary>
     Dim ss As String = "60"
     Dim ButtonStartText As String = "Countdown starten"
@@ -44,13 +44,13 @@ Public Class ShutdownForm
 #End Region
 #Region " _Tick "
     Private Sub CountDown_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CountDown.Tick
-        ' At i = 1 the label shows 00:00:00. Shutdown runs on the next tick.
-        If i > 0 Then
-            i = i - 1
-            ' Hours and minutes are derived from i after the decrement. For example, i = 5399
-            ' gives h = 1 and m = 89 - 60 = 29.
-            Dim h As String = Int(i / 60 / 60)
-            Dim m As String = Int((i / 60) - (h * 60))
+        ' At SecondsLeft = 1 the label shows 00:00:00. Shutdown runs on the next tick.
+        If SecondsLeft > 0 Then
+            SecondsLeft = SecondsLeft - 1
+            ' Hours and minutes are derived from SecondsLeft after the decrement. For example,
+            ' SecondsLeft = 5399 gives h = 1 and m = 89 - 60 = 29.
+            Dim h As String = Int(SecondsLeft / 60 / 60)
+            Dim m As String = Int((SecondsLeft / 60) - (h * 60))
             ' The string is converted to a number, reduced by one, and stored back as text. At
             ' "-1" it wraps to 59.
             ss = Int(ss - 1)
@@ -111,7 +111,7 @@ Public Class ShutdownForm
             GroupBoxConfig.Enabled = False
             ButtonStartCountdown.Text = ButtonStopText
             ' Total seconds. For example, 1 hour and 30 minutes gives 3600 + 1800 = 5400.
-            i = ((TimeHours.Value * 60) * 60) + (TimeMinutes.Value * 60)
+            SecondsLeft = ((TimeHours.Value * 60) * 60) + (TimeMinutes.Value * 60)
             CountDown.Enabled = True
             GroupBoxInfo.Enabled = True
         Else
