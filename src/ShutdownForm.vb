@@ -125,8 +125,7 @@ Public Class ShutdownForm
 #End Region
 #Region " _Resize "
     Private Sub ShutdownForm_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
-        Dim SourceForm As Form = DirectCast(sender, Form)
-        If SourceForm.WindowState = FormWindowState.Minimized Then
+        If Me.WindowState = FormWindowState.Minimized Then
             ' The tray icon is visible only while the form is hidden. A double-click restores the
             ' form and hides the icon.
             NotifyIcon.Visible = True
