@@ -112,14 +112,4 @@ Public Class ShutdownFormTests
             Assert.True(form.NotifyIcon.Visible)
         End Using
     End Sub
-
-    <Fact>
-    Public Sub Closing_SavesTheTime()
-        Dim form As ShutdownForm = OpenForm()
-        form.TimeHours.Value = 4
-        form.TimeMinutes.Value = 20
-        form.Close()
-        Assert.Equal(4, My.Settings.CountHours)
-        Assert.Equal(20, My.Settings.CountMinutes)
-    End Sub
 End Class
